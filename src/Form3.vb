@@ -1,19 +1,19 @@
 Public Class Form3
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
+        ' The selected entry's edit is applied first, so the file holds what the window shows.
+        If lst_veranstaltungen.SelectedIndex <> -1 Then
+            lst_veranstaltungen.Items(lst_veranstaltungen.SelectedIndex) = EditTextBox.Text
+        End If
+
         Dim content As New System.Text.StringBuilder()
         For Each element As Object In lst_veranstaltungen.Items
             ' Each entry is stored behind this prefix, which loading strips again. The list is
             ' sorted, so lines are written in ascending order.
             content.AppendLine("Veranstaltungen:" & element)
         Next
-        ' The file is overwritten whole on each save. The selected entry's edit below is applied
-        ' after this write, so it reaches the file only on the next save.
+        ' The file is overwritten whole on each save.
         IO.File.WriteAllText("C:\KMP\Veranstaltungen.ver", content.ToString())
-
-        If lst_veranstaltungen.SelectedIndex <> -1 Then
-            lst_veranstaltungen.Items(lst_veranstaltungen.SelectedIndex) = EditTextBox.Text
-        End If
     End Sub
 
     Private Sub Form3_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -4,6 +4,10 @@ Partial Class frm_main
     Friend WithEvents TrackBar7 As System.Windows.Forms.TrackBar
     Friend WithEvents cmd_loop4 As System.Windows.Forms.Button
     Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
+    Friend WithEvents TrackBar9 As System.Windows.Forms.TrackBar
+    Friend WithEvents cmd_loop5 As System.Windows.Forms.Button
+    Friend WithEvents TrackBar11 As System.Windows.Forms.TrackBar
+    Friend WithEvents cmd_loop6 As System.Windows.Forms.Button
     Friend WithEvents lbl_rest4 As System.Windows.Forms.Label
     Friend WithEvents lbl_curpos5 As System.Windows.Forms.Label
     Friend WithEvents lbl_p5_duration As System.Windows.Forms.Label
