@@ -604,6 +604,23 @@ Partial Public Class frm_main
 
     End Sub
 
+    Private Sub frm_main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.Text = "Karneval Media Player | Version: " + wasauchimmer.aktuellversion_global
+
+        ' The events come from the file that Form3 edits and Speichern writes. Without it the
+        ' list starts empty.
+        Dim filePath As String = "C:\KMP\Veranstaltungen.ver"
+        If File.Exists(filePath) Then
+            For Each line As String In File.ReadAllLines(filePath)
+                If line.StartsWith("Veranstaltungen:") Then
+                    cmb_party.Items.Add(line.Remove(0, 16))
+                End If
+            Next
+        End If
+
+        pl = New libZPlay.ZPlay()
+    End Sub
+
     Private Sub frm_main_Closed(sender As Object, e As EventArgs) Handles Me.Closed
         ' Application.Exit also ends the app when other forms, such as the hidden license form,
         ' are still open.
