@@ -1,0 +1,81 @@
+Imports System.Reflection
+
+''' <summary>
+''' Runs the KMP's windows as the program does, each test in a scratch working folder of its own,
+''' where the program's paths such as C:\KMP\Veranstaltungen.ver become file names.
+''' </summary>
+Friend Module Ui
+    Private ReadOnly answers As New List(Of Timer)
+
+    ''' <summary>A new scratch folder, the shared state as at start and frm_main shown and loaded.</summary>
+    Function Start(Optional eventList As String = Nothing) As frm_main
+        For Each pending In answers
+            pending.Dispose()
+        Next
+        answers.Clear()
+        My.MyProject.Forms.frm_main = Nothing
+        My.MyProject.Forms.Form2 = Nothing
+        My.MyProject.Forms.Form3 = Nothing
+        Environment.CurrentDirectory = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "kmp-" & Guid.NewGuid().ToString("N"))).FullName
+        If eventList IsNot Nothing Then File.WriteAllText("C:\KMP\Veranstaltungen.ver", eventList)
+        GetType(wasauchimmer).TypeInitializer.Invoke(Nothing, Nothing)
+        Dim main = My.MyProject.Forms.frm_main
+        main.Show()
+        Pump(100)
+        Return main
+    End Function
+
+    ''' <summary>Lets the windows and their timers run for the given time.</summary>
+    Sub Pump(milliseconds As Integer)
+        Dim until = DateTime.Now.AddMilliseconds(milliseconds)
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop While DateTime.Now < until
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next modal window: types fileName into a file dialog's name box when one is
+    ''' given, then presses the button with the caption. The list gets the window's texts.
+    ''' </summary>
+    Function Answer(caption As String, Optional fileName As String = Nothing) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim waiting As New Timer With {.Interval = 50}
+        AddHandler waiting.Tick,
+            Sub()
+                Dim dialog = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
+                If dialog Is Nothing Then Exit Sub
+                waiting.Stop()
+                seen.Add(dialog.Text)
+                For Each field In dialog.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).Where(Function(f) f.FieldType Is GetType(String))
+                    seen.Add(CStr(field.GetValue(dialog)))
+                Next
+                If fileName IsNot Nothing Then dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
+                dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = caption).PerformClick()
+            End Sub
+        answers.Add(waiting)
+        waiting.Start()
+        Return seen
+    End Function
+
+    ''' <summary>Writes a silent title of the given length (8 kHz, mono, 8 bit WAV).</summary>
+    Function Title(name As String, seconds As Integer) As String
+        Dim bytes = 8000 * seconds
+        Using w As New BinaryWriter(File.Create(name))
+            w.Write("RIFF".ToCharArray())
+            w.Write(36 + bytes)
+            w.Write("WAVEfmt ".ToCharArray())
+            w.Write(16)
+            w.Write(CShort(1))
+            w.Write(CShort(1))
+            w.Write(8000)
+            w.Write(8000)
+            w.Write(CShort(1))
+            w.Write(CShort(8))
+            w.Write("data".ToCharArray())
+            w.Write(bytes)
+            w.Write(New Byte(bytes - 1) {})
+        End Using
+        Return Path.GetFullPath(name)
+    End Function
+End Module

@@ -1,0 +1,8 @@
+#!/bin/bash
+# Builds the KMP with its tests and runs them under Xvfb with xunit's console runner on Mono.
+set -e
+cd "$(dirname "$0")/.."
+dotnet build tests/CALRETEC.Tests.vbproj -nologo -v q
+packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
+xvfb-run -a -s "-screen 0 1920x1080x24" mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
+    tests/bin/Debug/net48/CALRETEC.Tests.dll -parallel none "$@"
