@@ -319,11 +319,11 @@ Partial Public Class frm_main
     ''' Stops the sync timer while the thumb is dragged. Otherwise each tick would pull the thumb
     ''' back to the playing position.
     ''' </summary>
-    Private Sub GTrackBar1_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub GTrackBar1_MouseDown(sender As Object, e As MouseEventArgs) Handles GTrackBar_play1.MouseDown
         Timer4.Stop()
     End Sub
 
-    Private Sub GTrackBar1_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub GTrackBar1_MouseUp(sender As Object, e As MouseEventArgs) Handles GTrackBar_play1.MouseUp
         ' Seeks to where the thumb was released, then restarts the sync.
         AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = GTrackBar_play1.Value
 
@@ -633,7 +633,7 @@ Partial Public Class frm_main
         End If
     End Sub
 
-    Private Sub cmd_loop5_Click(sender As Object, e As EventArgs)
+    Private Sub cmd_loop5_Click(sender As Object, e As EventArgs) Handles cmd_loop5.Click
         Dim gettingloop5 As Boolean
         gettingloop5 = AxWindowsMediaPlayer5.settings.getMode("Loop")
         If gettingloop5 = "False" Then
@@ -645,7 +645,7 @@ Partial Public Class frm_main
         End If
     End Sub
 
-    Private Sub cmd_loop6_Click(sender As Object, e As EventArgs)
+    Private Sub cmd_loop6_Click(sender As Object, e As EventArgs) Handles cmd_loop6.Click
         Dim gettingloop6 As Boolean
         gettingloop6 = AxWindowsMediaPlayer6.settings.getMode("Loop")
         If gettingloop6 = "False" Then

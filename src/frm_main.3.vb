@@ -66,14 +66,14 @@ Partial Public Class frm_main
         TBTextToSpeech.Text = "Ohhkidoki!"
     End Sub
 
-    Private Sub txt_notes_1_GotFocus(sender As Object, e As EventArgs)
+    Private Sub txt_notes_1_GotFocus(sender As Object, e As EventArgs) Handles txt_notes_1.GotFocus
         ' "Notizbereich" acts as a placeholder. It is removed on focus and put back when the box
         ' is left empty, so a note whose text is exactly "Notizbereich" is also cleared on focus.
         If txt_notes_1.Text = "Notizbereich" Then
             txt_notes_1.Text = ""
         End If
     End Sub
-    Private Sub txt_notes_1_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txt_notes_1_LostFocus(sender As Object, e As EventArgs) Handles txt_notes_1.LostFocus
         If txt_notes_1.Text = "" Then
             txt_notes_1.Text = "Notizbereich"
         End If
@@ -171,7 +171,7 @@ Partial Public Class frm_main
         End If
     End Sub
 
-    Private Sub TrackBar9_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub TrackBar9_ValueChanged(sender As Object, e As EventArgs) Handles TrackBar9.ValueChanged
         AxWindowsMediaPlayer5.settings.volume = TrackBar9.Value
         If TrackBar9.Value = 0 Then
             AxWindowsMediaPlayer5.settings.mute = True
@@ -180,7 +180,7 @@ Partial Public Class frm_main
         End If
     End Sub
 
-    Private Sub TrackBar11_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub TrackBar11_ValueChanged(sender As Object, e As EventArgs) Handles TrackBar11.ValueChanged
         AxWindowsMediaPlayer6.settings.volume = TrackBar11.Value
         If TrackBar11.Value = 0 Then
             AxWindowsMediaPlayer6.settings.mute = True
@@ -198,7 +198,7 @@ Partial Public Class frm_main
         End If
     End Sub
 
-    Private Sub btn_extend_Click(sender As Object, e As EventArgs)
+    Private Sub btn_extend_Click(sender As Object, e As EventArgs) Handles btn_extend.Click
         Dim x As Integer
         Dim y As Integer
 
@@ -236,7 +236,7 @@ Partial Public Class frm_main
         End If
     End Sub
 
-    Private Sub cmd_shuffle_Click(sender As Object, e As EventArgs)
+    Private Sub cmd_shuffle_Click(sender As Object, e As EventArgs) Handles cmd_shuffle.Click
         ' Only the exact values "Aus" and "An" are handled. Any other value in shuffle leaves both
         ' the state and the colour unchanged.
         Select Case wasauchimmer.shuffle
@@ -250,17 +250,17 @@ Partial Public Class frm_main
     End Sub
 
 
-    Private Sub ListBox1_DragOver(sender As Object, e As DragEventArgs)
+    Private Sub ListBox1_DragOver(sender As Object, e As DragEventArgs) Handles ListBox1.DragOver
         ' Only file drops are accepted. Other data leaves the effect at None, so the cursor shows
         ' that dropping is not allowed.
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then e.Effect = DragDropEffects.Copy
     End Sub
 
-    Private Sub ListBox1_DragEnter(sender As Object, e As DragEventArgs)
+    Private Sub ListBox1_DragEnter(sender As Object, e As DragEventArgs) Handles ListBox1.DragEnter
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then e.Effect = DragDropEffects.All
     End Sub
 
-    Private Sub ListBox1_DragDrop(sender As Object, e As DragEventArgs)
+    Private Sub ListBox1_DragDrop(sender As Object, e As DragEventArgs) Handles ListBox1.DragDrop
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             Dim strFiles() As String = DirectCast(e.Data.GetData(DataFormats.FileDrop), String())
             ' Dropped paths are appended in the order they were dropped. There is no check for
@@ -307,11 +307,11 @@ Partial Public Class frm_main
         End If
     End Sub
 
-    Private Sub btnIP_Click(sender As Object, e As EventArgs)
+    Private Sub btnIP_Click(sender As Object, e As EventArgs) Handles btnIP.Click
         Call Shell("cmd /k ipconfig", vbMinimizedFocus)
     End Sub
 
-    Private Sub PfadÖffnenToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PfadÖffnenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PfadÖffnenToolStripMenuItem.Click
         If ListBox1.SelectedIndex = -1 Then
             MessageBox.Show("Es ist nichts ausgewählt." + Chr(13) + Chr(10) + "Bitte erst einen Titel auswählen!", "Karneval Media Player")
             Exit Sub
@@ -333,7 +333,7 @@ Partial Public Class frm_main
         Dim PathToExe As String = "C:\PC_DIMMER\PC_DIMMER_CMD.exe "
         Dim Computer As String = "127.0.0.1 10160 "
         Dim Scene As String = "start_scene {369D2FC7-D8BF-4F11-814A-A73879CEE2DD}"
-        Call Shell(PathToExe & Computer & Chr(34) & Scene, AppWinStyle.Hide)
+        Call Shell(PathToExe & Computer & Chr(34) & Scene & Chr(34), AppWinStyle.Hide)
     End Sub
 
 
@@ -342,7 +342,7 @@ Partial Public Class frm_main
         Dim PathToExe As String = "C:\PC_DIMMER\PC_DIMMER_CMD.exe "
         Dim Computer As String = "127.0.0.1 10160 "
         Dim Scene As String = "start_scene {22C607E8-21B7-44CD-918A-F2DD5911C482}"
-        Call Shell(PathToExe & Computer & Chr(34) & Scene, AppWinStyle.Hide)
+        Call Shell(PathToExe & Computer & Chr(34) & Scene & Chr(34), AppWinStyle.Hide)
     End Sub
 
 
@@ -351,7 +351,7 @@ Partial Public Class frm_main
         Dim PathToExe As String = "C:\PC_DIMMER\PC_DIMMER_CMD.exe "
         Dim Computer As String = "127.0.0.1 10160 "
         Dim Scene As String = "start_scene {3DCDF178-D479-4BD4-99B2-14EFFCFF6575}"
-        Call Shell(PathToExe & Computer & Chr(34) & Scene, AppWinStyle.Hide)
+        Call Shell(PathToExe & Computer & Chr(34) & Scene & Chr(34), AppWinStyle.Hide)
     End Sub
 
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
@@ -359,7 +359,7 @@ Partial Public Class frm_main
         Dim PathToExe As String = "C:\PC_DIMMER\PC_DIMMER_CMD.exe "
         Dim Computer As String = "127.0.0.1 10160 "
         Dim Scene As String = "start_scene {CC9F2B14-3CC0-470B-B342-96145FBB2D11}"
-        Call Shell(PathToExe & Computer & Chr(34) & Scene, AppWinStyle.Hide)
+        Call Shell(PathToExe & Computer & Chr(34) & Scene & Chr(34), AppWinStyle.Hide)
     End Sub
 
     Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
@@ -367,7 +367,7 @@ Partial Public Class frm_main
         Dim PathToExe As String = "C:\PC_DIMMER\PC_DIMMER_CMD.exe "
         Dim Computer As String = "127.0.0.1 10160 "
         Dim Scene As String = "start_scene {AF280019-1752-4506-98B0-987DEDF854E3}"
-        Call Shell(PathToExe & Computer & Chr(34) & Scene, AppWinStyle.Hide)
+        Call Shell(PathToExe & Computer & Chr(34) & Scene & Chr(34), AppWinStyle.Hide)
     End Sub
 
     Private Sub btnFade_Click(sender As Object, e As EventArgs)

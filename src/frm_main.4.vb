@@ -357,15 +357,15 @@ Partial Public Class frm_main
         End If
     End Sub
 
-    Private Sub lblLaufschrift1_Click(sender As Object, e As EventArgs)
+    Private Sub lblLaufschrift1_Click(sender As Object, e As EventArgs) Handles lblLaufschrift1.Click
         ListBox1.SelectedItem = lblLaufschrift1.Text
     End Sub
 
-    Private Sub lblLaufschrift2_Click(sender As Object, e As EventArgs)
+    Private Sub lblLaufschrift2_Click(sender As Object, e As EventArgs) Handles lblLaufschrift2.Click
         ListBox1.SelectedItem = lblLaufschrift1.Text
     End Sub
 
-    Private Sub panelLaufschrift_Click(sender As Object, e As EventArgs)
+    Private Sub panelLaufschrift_Click(sender As Object, e As EventArgs) Handles panelLaufschrift.Click
         ListBox1.SelectedItem = lblLaufschrift1.Text
     End Sub
 

@@ -305,8 +305,8 @@ Partial Public Class frm_main
         fbd.SelectedPath = "C:\"
 
         If fbd.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Dim sourceFolder As String = "C:\KMP\" & cmb_year.Text & "\" & cmb_party.Text & " "
-            Dim targetFolder = fbd.SelectedPath & "\" & cmb_year.Text & "\" & cmb_party.Text & " "
+            Dim sourceFolder As String = "C:\KMP\" & cmb_year.Text & "\" & cmb_party.Text
+            Dim targetFolder = fbd.SelectedPath & "\" & cmb_year.Text & "\" & cmb_party.Text
 
             'Zielpfad korrigieren
             If targetFolder.Contains("\\") Then
@@ -417,7 +417,7 @@ Partial Public Class frm_main
     End Sub
 
     Private Sub cmd_dimmer_down_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_dimmer_down.Click
-        Dim URL As WebRequest = System.Net.WebRequest.Create("http://192.168.178.250/light/0?brightness=1&transition=2000n")
+        Dim URL As WebRequest = System.Net.WebRequest.Create("http://192.168.178.250/light/0?brightness=1&transition=2000")
         URL.Method = "POST"
         URL.ContentType = "application/x-www-form-urlencoded"
         URL.Timeout = 30000

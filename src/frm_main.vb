@@ -142,6 +142,119 @@ Partial Public Class frm_main
      'Ab hier alle "SONGPLAYER-Player
 
     '****************************************************************************************************************************************
+    'PLAY 1 STARTEN+PAUSE
+    '****************************************************************************************************************************************
+    Private Sub cmd_play_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_play_1.Click
+        ' Play switches deck 1 exactly as the Space key in the playlist does.
+        ListBox1_KeyDown(ListBox1, New KeyEventArgs(Keys.Space))
+    End Sub
+
+    '****************************************************************************************************************************************
+    'PLAY 2 STARTEN+PAUSE+TITEL einsetzen
+    '****************************************************************************************************************************************
+    Private Sub cmd_play_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_play_2.Click
+
+        If TextBox2.Text <> "" Then
+
+            ' Same toggle as deck 5, using TextBox2 and AxWindowsMediaPlayer2.
+            Select Case playpause2
+                Case "Play"
+                    playpause2 = "Pause"
+                    cmd_play_2.Text = "Pause"
+                    cmd_play_2.BackColor = Color.Yellow
+                    If AxWindowsMediaPlayer2.playState = WMPLib.WMPPlayState.wmppsPaused Then
+                        AxWindowsMediaPlayer2.Ctlcontrols.play()
+                    Else
+                        AxWindowsMediaPlayer2.URL = TextBox2.Text
+                    End If
+
+                    Exit Sub
+
+                Case "Pause"
+                    playpause2 = "Play"
+                    cmd_play_2.Text = "Play"
+                    cmd_play_2.BackColor = Color.Green
+                    AxWindowsMediaPlayer2.Ctlcontrols.pause()
+
+                    Exit Sub
+
+            End Select
+
+        End If
+
+    End Sub
+
+    '****************************************************************************************************************************************
+    'PLAY 3 STARTEN+PAUSE+TITEL einsetzen
+    '****************************************************************************************************************************************
+    Private Sub cmd_play_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_play_3.Click
+
+        If TextBox5.Text <> "" Then
+
+            ' Same toggle as deck 5, using TextBox5 and AxWindowsMediaPlayer3.
+            Select Case playpause3
+                Case "Play"
+                    playpause3 = "Pause"
+                    cmd_play_3.Text = "Pause"
+                    cmd_play_3.BackColor = Color.Yellow
+                    If AxWindowsMediaPlayer3.playState = WMPLib.WMPPlayState.wmppsPaused Then
+                        AxWindowsMediaPlayer3.Ctlcontrols.play()
+                    Else
+                        AxWindowsMediaPlayer3.URL = TextBox5.Text
+                    End If
+
+                    Exit Sub
+
+                Case "Pause"
+                    playpause3 = "Play"
+                    cmd_play_3.Text = "Play"
+                    cmd_play_3.BackColor = Color.Green
+                    AxWindowsMediaPlayer3.Ctlcontrols.pause()
+
+                    Exit Sub
+
+            End Select
+
+        End If
+
+    End Sub
+
+    '****************************************************************************************************************************************
+    'PLAY 4 STARTEN+PAUSE+TITEL einsetzen
+    '****************************************************************************************************************************************
+    Private Sub cmd_play_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_play_4.Click
+
+        If TextBox7.Text <> "" Then
+
+            ' Same toggle as deck 5, using TextBox7 and AxWindowsMediaPlayer4.
+            Select Case playpause4
+                Case "Play"
+                    playpause4 = "Pause"
+                    cmd_play_4.Text = "Pause"
+                    cmd_play_4.BackColor = Color.Yellow
+                    If AxWindowsMediaPlayer4.playState = WMPLib.WMPPlayState.wmppsPaused Then
+                        AxWindowsMediaPlayer4.Ctlcontrols.play()
+                    Else
+                        AxWindowsMediaPlayer4.URL = TextBox7.Text
+                    End If
+
+                    Exit Sub
+
+                Case "Pause"
+                    playpause4 = "Play"
+                    cmd_play_4.Text = "Play"
+                    cmd_play_4.BackColor = Color.Green
+                    AxWindowsMediaPlayer4.Ctlcontrols.pause()
+
+                    Exit Sub
+
+            End Select
+
+        End If
+
+    End Sub
+
+    '****************************************************************************************************************************************
     'PLAY 5 STARTEN+PAUSE+TITEL einsetzen
     '****************************************************************************************************************************************
     Private Sub cmd_play_5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_play_5.Click
@@ -183,7 +296,7 @@ Partial Public Class frm_main
     '****************************************************************************************************************************************
     'PLAY 6 STARTEN+PAUSE+TITEL einsetzen
     '****************************************************************************************************************************************
-    Private Sub cmd_play_6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmd_play_6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_play_6.Click
 
         If TextBox11.Text <> "" Then
 
@@ -348,7 +461,7 @@ Partial Public Class frm_main
     '****************************************************************************************************************************************
     'STOP 6 X-  DEN Button zum stoppen-freigaben+zeiten löschen usw...
     '****************************************************************************************************************************************
-    Private Sub cmd_stop_6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmd_stop_6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_stop_6.Click
         AxWindowsMediaPlayer6.close()
 
         lbl_rest6.Text = "00:00"
@@ -478,11 +591,9 @@ Partial Public Class frm_main
                 ' are skipped.
                 If InStr(m3u, "C:") Then
                     Me.ListBox1.Items.Add(m3u)
-                End If
-                If InStr(m3u, "..\") Then
+                ElseIf InStr(m3u, "..\") Then
                     ' Every "..\" in the line becomes "C:\", so "..\Musik\a.mp3" turns into
-                    ' "C:\Musik\a.mp3". A line that holds both "C:" and "..\" passes both tests
-                    ' and is added twice, once as it stands and once rewritten.
+                    ' "C:\Musik\a.mp3". A line that also holds "C:" was added as it stands above.
                     c = m3u.Replace("..\", "C:\")
                     Me.ListBox1.Items.Add(c)
                 End If
@@ -564,7 +675,7 @@ Partial Public Class frm_main
     '****************************************************************************************************************************************
     'Einzeltitel einladen über Button "cmd_open_6 X-"
     '****************************************************************************************************************************************
-    Private Sub cmd_open_6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmd_open_6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_open_6.Click
         'Einstellungen für Dialog zur Titelwahl
         OpenFileDialog6.Filter = "MP3 Files (*.mp3)|*.mp3|Alle Dateien (*.*)|*.*"
         OpenFileDialog6.Title = "Bitte wählen Sie die gewünschten Medien aus."
@@ -596,7 +707,7 @@ Partial Public Class frm_main
     '****************************************************************************************************************************************
     'Hier in der Listbox auf DoppelClick einen Titel zum Play ausgewählt wurde...
     '****************************************************************************************************************************************
-    Private Sub ListBox1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListBox1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox1.DoubleClick
 
         ' -1 means nothing is selected, for example after a double-click on empty space in the
         ' list. Then nothing happens.
@@ -663,7 +774,7 @@ Partial Public Class frm_main
     '****************************************************************************************************************************************
     'ListBox ENTF Taste aktiviert
     '****************************************************************************************************************************************
-    Private Sub ListBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub ListBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ListBox1.KeyDown
         'Enter-Taste 
         If e.KeyCode = Keys.Enter Then
             ' Enter on an empty list does nothing.

@@ -58,23 +58,24 @@ Friend Module Ui
         Return seen
     End Function
 
-    ''' <summary>Writes a silent title of the given length (8 kHz, mono, 8 bit WAV).</summary>
+    ''' <summary>Raises a control's event through its OnX method, as a real key, click or drag does.</summary>
+    Function Raise(Of T As EventArgs)(target As Control, eventName As String, args As T) As T
+        target.GetType().GetMethod("On" & eventName, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(T)}, Nothing).Invoke(target, {args})
+        Return args
+    End Function
+
+    ''' <summary>Writes a silent MP3 title of the given length: MPEG-1 layer III frames of 144 bytes
+    ''' at 32 kbit/s, each 36 ms long.</summary>
     Function Title(name As String, seconds As Integer) As String
-        Dim bytes = 8000 * seconds
-        Using w As New BinaryWriter(File.Create(name))
-            w.Write("RIFF".ToCharArray())
-            w.Write(36 + bytes)
-            w.Write("WAVEfmt ".ToCharArray())
-            w.Write(16)
-            w.Write(CShort(1))
-            w.Write(CShort(1))
-            w.Write(8000)
-            w.Write(8000)
-            w.Write(CShort(1))
-            w.Write(CShort(8))
-            w.Write("data".ToCharArray())
-            w.Write(bytes)
-            w.Write(New Byte(bytes - 1) {})
+        Dim frame(143) As Byte
+        frame(0) = &HFF
+        frame(1) = &HFB
+        frame(2) = &H18
+        frame(3) = &HC0
+        Using mp3 = File.Create(name)
+            For i = 1 To Math.Ceiling(seconds / 0.036)
+                mp3.Write(frame, 0, frame.Length)
+            Next
         End Using
         Return Path.GetFullPath(name)
     End Function
