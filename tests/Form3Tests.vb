@@ -1,4 +1,6 @@
 Public Class Form3Tests
+    Inherits UiTest
+
     Private Function OpenList() As Form3
         Dim main = Start()
         File.WriteAllText("C:\KMP\Veranstaltungen.ver", "Veranstaltungen:Umzug" & vbCrLf & "Veranstaltungen:Sitzung" & vbCrLf)

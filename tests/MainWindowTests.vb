@@ -1,6 +1,8 @@
 Imports WMPLib
 
 Public Class MainWindowTests
+    Inherits UiTest
+
     <Fact>
     Sub LoadsTheEventsAndTitleAtStart()
         Dim main = Start("Veranstaltungen:Umzug" & vbCrLf & "Veranstaltungen:Sitzung" & vbCrLf)

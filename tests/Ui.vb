@@ -5,14 +5,17 @@ Imports System.Reflection
 ''' where the program's paths such as C:\KMP\Veranstaltungen.ver become file names.
 ''' </summary>
 Friend Module Ui
-    Private ReadOnly answers As New List(Of Timer)
+    Private watcher As Timer
+    Private ReadOnly pending As New Queue(Of Action(Of Form))
+    Private answered As Form
 
     ''' <summary>A new scratch folder, the shared state as at start and frm_main shown and loaded.</summary>
     Function Start(Optional eventList As String = Nothing) As frm_main
-        For Each pending In answers
-            pending.Dispose()
-        Next
-        answers.Clear()
+        watcher?.Dispose()
+        pending.Clear()
+        watcher = New Timer With {.Interval = 50}
+        AddHandler watcher.Tick, AddressOf AnswerNext
+        watcher.Start()
         My.MyProject.Forms.frm_main = Nothing
         My.MyProject.Forms.Form2 = Nothing
         My.MyProject.Forms.Form3 = Nothing
@@ -35,28 +38,30 @@ Friend Module Ui
     End Sub
 
     ''' <summary>
-    ''' Answers the next modal window: types fileName into a file dialog's name box when one is
-    ''' given, then presses the button with the caption. The list gets the window's texts.
+    ''' Answers the next modal window that is not answered yet: types fileName into a file dialog's
+    ''' name box when one is given, then presses the button with the caption. The list gets the
+    ''' window's texts.
     ''' </summary>
     Function Answer(caption As String, Optional fileName As String = Nothing) As List(Of String)
         Dim seen As New List(Of String)
-        Dim waiting As New Timer With {.Interval = 50}
-        AddHandler waiting.Tick,
-            Sub()
-                Dim dialog = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
-                If dialog Is Nothing Then Exit Sub
-                waiting.Stop()
+        pending.Enqueue(
+            Sub(dialog)
                 seen.Add(dialog.Text)
                 For Each field In dialog.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).Where(Function(f) f.FieldType Is GetType(String))
                     seen.Add(CStr(field.GetValue(dialog)))
                 Next
                 If fileName IsNot Nothing Then dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
                 dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = caption).PerformClick()
-            End Sub
-        answers.Add(waiting)
-        waiting.Start()
+            End Sub)
         Return seen
     End Function
+
+    Private Sub AnswerNext(sender As Object, e As EventArgs)
+        Dim dialog = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
+        If dialog Is Nothing OrElse dialog Is answered OrElse pending.Count = 0 Then Exit Sub
+        answered = dialog
+        pending.Dequeue()(dialog)
+    End Sub
 
     ''' <summary>Raises a control's event through its OnX method, as a real key, click or drag does.</summary>
     Function Raise(Of T As EventArgs)(target As Control, eventName As String, args As T) As T
@@ -80,3 +85,19 @@ Friend Module Ui
         Return Path.GetFullPath(name)
     End Function
 End Module
+
+''' <summary>
+''' Closes a test's windows while the display is still there, so that none is left to the
+''' finalizers when the runner ends.
+''' </summary>
+Public MustInherit Class UiTest
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each window In Application.OpenForms.Cast(Of Form)().ToList()
+            window.Dispose()
+        Next
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+    End Sub
+End Class
