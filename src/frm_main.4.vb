@@ -563,7 +563,7 @@ Partial Public Class frm_main
     End Sub
     Private Sub btn_rollo_runter_Click(sender As Object, e As EventArgs) Handles btn_rollo_runter.Click
         ' The command travels in the query string. The POST carries an empty body.
-        Dim uri As [String] = "http://192.168.178.241/roller/0?go=close"
+        Dim uri As [String] = "http://" & System.Configuration.ConfigurationManager.AppSettings("AdresseRollo") & "/roller/0?go=close"
         Dim oHttpWebRequest As WebRequest = WebRequest.Create(uri)
         oHttpWebRequest.Method = "POST"
         oHttpWebRequest.ContentType = "application/x-www-form-urlencoded"
@@ -587,7 +587,7 @@ Partial Public Class frm_main
 
     Private Sub btn_rollo_hoch_Click(sender As Object, e As EventArgs) Handles btn_rollo_hoch.Click
         ' Same request as for lowering, with go=open.
-        Dim uri As [String] = "http://192.168.178.241/roller/0?go=open"
+        Dim uri As [String] = "http://" & System.Configuration.ConfigurationManager.AppSettings("AdresseRollo") & "/roller/0?go=open"
         Dim oHttpWebRequest As WebRequest = WebRequest.Create(uri)
         oHttpWebRequest.Method = "POST"
         oHttpWebRequest.ContentType = "application/x-www-form-urlencoded"

@@ -381,7 +381,7 @@ Partial Public Class frm_main
     Private Sub TrackBar_Dimmer_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles TrackBar_Dimmer.Scroll
         ' The brightness is the trackbar value placed in the query string. The request body stays
         ' empty.
-        Dim URL As WebRequest = System.Net.WebRequest.Create("http://192.168.178.250/light/0?brightness=" & (TrackBar_Dimmer.Value))
+        Dim URL As WebRequest = System.Net.WebRequest.Create("http://" & System.Configuration.ConfigurationManager.AppSettings("AdresseDimmer") & "/light/0?brightness=" & (TrackBar_Dimmer.Value))
         URL.Method = "POST"
         URL.ContentType = "application/x-www-form-urlencoded"
         URL.Timeout = 30000
@@ -403,7 +403,7 @@ Partial Public Class frm_main
     Private Sub cmd_dimmer_up_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_dimmer_up.Click
         ' This sends a fixed brightness of 100 with a transition parameter. The trackbar position
         ' is not changed.
-        Dim URL As WebRequest = System.Net.WebRequest.Create("http://192.168.178.250/light/0?brightness=100&transition=5000")
+        Dim URL As WebRequest = System.Net.WebRequest.Create("http://" & System.Configuration.ConfigurationManager.AppSettings("AdresseDimmer") & "/light/0?brightness=100&transition=5000")
         URL.Method = "POST"
         URL.ContentType = "application/x-www-form-urlencoded"
         URL.Timeout = 30000
@@ -417,7 +417,7 @@ Partial Public Class frm_main
     End Sub
 
     Private Sub cmd_dimmer_down_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_dimmer_down.Click
-        Dim URL As WebRequest = System.Net.WebRequest.Create("http://192.168.178.250/light/0?brightness=1&transition=2000")
+        Dim URL As WebRequest = System.Net.WebRequest.Create("http://" & System.Configuration.ConfigurationManager.AppSettings("AdresseDimmer") & "/light/0?brightness=1&transition=2000")
         URL.Method = "POST"
         URL.ContentType = "application/x-www-form-urlencoded"
         URL.Timeout = 30000
@@ -433,7 +433,7 @@ Partial Public Class frm_main
     Private Sub TrackBar_Dimmer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TrackBar_Dimmer.Click
         ' This is the same request as the Scroll handler, so a click without dragging also sends
         ' the current value.
-        Dim URL As WebRequest = System.Net.WebRequest.Create("http://192.168.178.250/light/0?brightness=" & (TrackBar_Dimmer.Value))
+        Dim URL As WebRequest = System.Net.WebRequest.Create("http://" & System.Configuration.ConfigurationManager.AppSettings("AdresseDimmer") & "/light/0?brightness=" & (TrackBar_Dimmer.Value))
         URL.Method = "POST"
         URL.ContentType = "application/x-www-form-urlencoded"
         URL.Timeout = 30000

@@ -8,4 +8,4 @@ packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //'
 home=$(mktemp -d)
 mkdir "$home/Desktop"
 HOME=$home xvfb-run -a -s "-screen 0 1920x1080x24" mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
-    tests/bin/Debug/net48/CALRETEC.Tests.dll -parallel none -noappdomain "$@"
+    tests/bin/Debug/net48/CALRETEC.Tests.dll -parallel none "$@"
