@@ -356,6 +356,7 @@ Partial Class frm_main
         Me.TrackBar1.Size = New System.Drawing.Size(140, 26)
         Me.TrackBar1.Maximum = 100
         Me.TrackBar1.TickStyle = System.Windows.Forms.TickStyle.None
+        Me.TrackBar1.Value = 100
         '
         'cmd_mute
         '
