@@ -74,7 +74,8 @@ Friend Class ClockPlayer
 
     Public ReadOnly Property IsPlaying As Boolean
         Get
-            Dim unused = Position
+            ' Reading the position first lets a title that has reached its end stop or start over.
+            Dim seconds = Position
             Return playing
         End Get
     End Property

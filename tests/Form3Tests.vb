@@ -60,4 +60,17 @@ Public Class Form3Tests
         Assert.False(list.Visible)
         Assert.True(My.MyProject.Forms.frm_main.Visible)
     End Sub
+
+    <Fact>
+    Sub TheLicenceViewShowsTheVersionAndGoesBack()
+        Dim main = Start()
+        main.LizenzAnzeigenToolStripMenuItem.PerformClick()
+        Pump(100)
+        Dim licence = My.MyProject.Forms.Form2
+        Assert.Equal("Karneval Media Player | Version: " & aktuellversion_global & " | Lizenz", licence.Text)
+        Assert.False(main.Visible)
+        licence.btn_zurueck.PerformClick()
+        Assert.False(licence.Visible)
+        Assert.True(main.Visible)
+    End Sub
 End Class
