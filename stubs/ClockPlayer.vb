@@ -20,16 +20,12 @@ Friend Class ClockPlayer
             length = 0
         End Try
         loaded = True
-        playing = False
-        paused = False
-        startPosition = 0
+        [Stop]()
     End Sub
 
     Public Sub Unload()
         loaded = False
-        playing = False
-        paused = False
-        startPosition = 0
+        [Stop]()
     End Sub
 
     Public Sub Play()
