@@ -2052,6 +2052,10 @@ Partial Class frm_main
         '
         Me.Timer_reinhoeren.Interval = 500
         '
+        'OpenFileDialog1
+        '
+        Me.OpenFileDialog1.Multiselect = True
+        '
         'frm_main
         '
         Me.ClientSize = New System.Drawing.Size(1355, 887)
