@@ -78,18 +78,8 @@ Public Class DeviceTests
     <Fact>
     Sub ALightSceneStartsPcDimmerWithItsScene()
         Dim main = Start()
-        Dim standIn = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "programs.exe")
-        Directory.CreateDirectory("C:/PC_DIMMER")
-        For Each name In {"C:\PC_DIMMER\PC_DIMMER_CMD.exe", "C:/PC_DIMMER/PC_DIMMER_CMD.exe"}
-            File.Copy(standIn, name)
-            Process.Start("chmod", "+x """ & name & """").WaitForExit()
-        Next
+        InstallProgramStandIn("C:\PC_DIMMER\PC_DIMMER_CMD.exe", "C:/PC_DIMMER/PC_DIMMER_CMD.exe")
         main.Button10.PerformClick()
-        Dim until = DateTime.Now.AddSeconds(10)
-        Do Until File.Exists("stand-ins.log") OrElse DateTime.Now > until
-            Threading.Thread.Sleep(50)
-        Loop
-        Pump(300)
-        Assert.Equal({"C:\PC_DIMMER\PC_DIMMER_CMD.exe 127.0.0.1 10160 start_scene {AF280019-1752-4506-98B0-987DEDF854E3}"}, File.ReadAllLines("stand-ins.log"))
+        Assert.Equal({"C:\PC_DIMMER\PC_DIMMER_CMD.exe 127.0.0.1 10160 start_scene {AF280019-1752-4506-98B0-987DEDF854E3}"}, StandInLog())
     End Sub
 End Class

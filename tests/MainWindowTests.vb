@@ -257,4 +257,29 @@ Public Class MainWindowTests
         Assert.Equal("Ich glaub ich Spinne!", main.TBTextToSpeech.Text)
         main.btn_pcspeak.PerformClick()
     End Sub
+
+    <Fact>
+    Sub WebsiteStartsTheBrowserAndTheWindowStaysOpen()
+        Dim main = Start()
+        InstallProgramStandIn("https:/www.product-site.example/#pricing-and-download")
+        main.WebsiteToolStripMenuItem.PerformClick()
+        Assert.Equal({"#pricing-and-download "}, StandInLog())
+        Assert.True(main.Visible)
+    End Sub
+
+    <Fact>
+    Sub AnEventShowsItsNummernPictureOrThePlaceholder()
+        Dim main = Start("Veranstaltungen:Umzug" & vbCrLf & "Veranstaltungen:Sitzung" & vbCrLf)
+        For Each name In {"C:\KMP\placeholder_nummern.jpg", "C:\KMP\2026\Nummern\Umzug.jpg"}
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "placeholder_nummern.jpg"), name)
+        Next
+        main.cmb_year.Text = "2026"
+        main.cmb_party.SelectedIndex = 0
+        Assert.Equal("C:\KMP\2026\Nummern\Umzug.jpg", main.picbox_nummern.ImageLocation)
+        Pump(300)
+        main.cmb_party.SelectedIndex = 1
+        Pump(300)
+        Assert.Equal("C:\KMP\placeholder_nummern.jpg", main.picbox_nummern.ImageLocation)
+        Assert.Equal(Color.White.ToArgb(), CType(main.picbox_nummern.Image, Bitmap).GetPixel(8, 8).ToArgb())
+    End Sub
 End Class

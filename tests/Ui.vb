@@ -69,6 +69,26 @@ Friend Module Ui
         Return args
     End Function
 
+    ''' <summary>Puts the program stand-in into the working folder under each of the names, as start.sh does.</summary>
+    Sub InstallProgramStandIn(ParamArray names As String())
+        For Each name In names
+            Dim folder = Path.GetDirectoryName(name)
+            If folder <> "" Then Directory.CreateDirectory(folder)
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "programs.exe"), name)
+            Process.Start("chmod", "+x """ & name & """").WaitForExit()
+        Next
+    End Sub
+
+    ''' <summary>The lines of the program stand-in's stand-ins.log, once it is written (within ten seconds).</summary>
+    Function StandInLog() As String()
+        Dim until = DateTime.Now.AddSeconds(10)
+        Do Until File.Exists("stand-ins.log") OrElse DateTime.Now > until
+            Threading.Thread.Sleep(50)
+        Loop
+        Pump(300)
+        Return File.ReadAllLines("stand-ins.log")
+    End Function
+
     ''' <summary>Writes a silent MP3 title of the given length: MPEG-1 layer III frames of 144 bytes
     ''' at 32 kbit/s, each 36 ms long.</summary>
     Function Title(name As String, seconds As Integer) As String
