@@ -225,7 +225,8 @@ Partial Public Class frm_main
             If AxWindowsMediaPlayer1.playState = WMPPlayState.wmppsStopped Then
                 ' With no selection, SelectedIndex is -1 and is treated as before the first entry,
                 ' so the next step selects item 0 when shuffle is off. Shuffle is only consulted
-                ' here. From the last entry, the list always wraps to item 0.
+                ' here. From the last entry, the list always wraps to item 0; an empty list has
+                ' no entry to go to.
                 If ListBox1.SelectedIndex < ListBox1.Items.Count - 1 Then
                     Dim songtitle As String
                     If shuffle = "An" Then
@@ -263,7 +264,7 @@ Partial Public Class frm_main
                             timerLaufschrift.Enabled = False
                         End If
                     End With
-                ElseIf ListBox1.SelectedIndex = ListBox1.Items.Count - 1 Then
+                ElseIf ListBox1.SelectedIndex = ListBox1.Items.Count - 1 AndAlso ListBox1.Items.Count > 0 Then
                     ListBox1.SelectedIndex = 0
                     AxWindowsMediaPlayer1.URL = ListBox1.SelectedItem
                     If mutemode = "Muted" Then

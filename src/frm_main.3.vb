@@ -467,7 +467,7 @@ Partial Public Class frm_main
                                 Me.timerlaufschrift_fade22.Enabled = False
                             End If
                         End With
-                    ElseIf ListBox1.SelectedIndex = ListBox1.Items.Count - 1 Then
+                    ElseIf ListBox1.SelectedIndex = ListBox1.Items.Count - 1 AndAlso ListBox1.Items.Count > 0 Then
                         ListBox1.SelectedIndex = 0
                         AxWindowsMediaPlayerFade22.URL = ListBox1.SelectedItem
                         Dim songname As String = ListBox1.SelectedItem
@@ -538,7 +538,7 @@ Partial Public Class frm_main
                                 Me.timerlaufschrift_fade11.Enabled = False
                             End If
                         End With
-                    ElseIf ListBox1.SelectedIndex = ListBox1.Items.Count - 1 Then
+                    ElseIf ListBox1.SelectedIndex = ListBox1.Items.Count - 1 AndAlso ListBox1.Items.Count > 0 Then
                         ListBox1.SelectedIndex = 0
                         AxWindowsMediaPlayerFade11.URL = ListBox1.SelectedItem
                         Dim songname As String = ListBox1.SelectedItem

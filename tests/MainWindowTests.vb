@@ -146,6 +146,25 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Sub AnEmptiedListLeavesTheIdleDjDeckIdle()
+        Dim main = Start()
+        main.TabControl1.SelectedTab = main.TabPage2
+        main.ListBox1.Items.Add(Title("a.mp3", 10))
+        main.cmd_play_fade11.PerformClick()
+        main.ListBox1.Items.Clear()
+        Pump(600)
+        Assert.Equal(WMPPlayState.wmppsUndefined, main.AxWindowsMediaPlayerFade22.playState)
+
+        main.ListBox1.Items.Add(Title("b.mp3", 10))
+        main.cmd_play_fade22.PerformClick()
+        main.cmd_stop_fade11.PerformClick()
+        main.ListBox1.Items.Clear()
+        Pump(600)
+        Assert.Equal(WMPPlayState.wmppsPlaying, main.AxWindowsMediaPlayerFade22.playState)
+        Assert.Equal(WMPPlayState.wmppsUndefined, main.AxWindowsMediaPlayerFade11.playState)
+    End Sub
+
+    <Fact>
     Sub AnEncoreJumpsAndItsBoxTakesOnlyDigits()
         Dim main = Start()
         main.ListBox1.Items.Add(Title("lang.mp3", 40))
@@ -190,7 +209,7 @@ Public Class MainWindowTests
     <Fact>
     Sub PlaylistModeGoesOnToTheNextTitleAndShuffleOnlyWithIt()
         Dim main = Start()
-        main.ListBox1.Items.AddRange({Title("a.mp3", 1), Title("b.mp3", 5)})
+        main.ListBox1.Items.AddRange({Title("a.mp3", 1), Title("b.mp3", 2)})
         main.cmd_playlist_1.PerformClick()
         Assert.True(main.cmd_shuffle.Enabled)
         main.cmd_shuffle.PerformClick()
@@ -203,6 +222,10 @@ Public Class MainWindowTests
         Pump(1800)
         Assert.Equal(1, main.ListBox1.SelectedIndex)
         Assert.Equal(main.ListBox1.Items(1), main.AxWindowsMediaPlayer1.URL)
+        ' The list emptied while the title plays: at its end nothing follows.
+        main.ListBox1.Items.Clear()
+        Pump(2500)
+        Assert.Equal(WMPPlayState.wmppsStopped, main.AxWindowsMediaPlayer1.playState)
 
         main.cmd_playlist_1.PerformClick()
         Assert.False(main.cmd_shuffle.Enabled)
