@@ -463,8 +463,9 @@ Partial Public Class frm_main
         temppos.sec = TrackBar_reinhoeren.Value
         ' Seeks in seconds from the start of the stream, matching the bar's unit.
         pl.Seek(TTimeFormat.tfSecond, temppos, TSeekMethod.smFromBeginning)
-        ' The button is set to offer Pause and the timer restarted, so the label follows the new
-        ' position.
+        ' A paused or stopped preview plays on from there, so the button offering Pause holds true.
+        ' The timer is restarted, so the label follows the new position.
+        If playpause_reinhören = "Play" Then pl.StartPlayback()
         playpause_reinhören = "Pause"
         btn_play_test.Text = "Pause"
         btn_play_test.BackColor = Color.Yellow
@@ -570,18 +571,25 @@ Partial Public Class frm_main
         ' 30000 ms means the click can block the UI for up to 30 s. GetResponse throws a
         ' WebException on timeout or on an error status.
         oHttpWebRequest.Timeout = 30000
-        ' Closing the request stream without writing sends the zero-length body before the
-        ' response is requested.
-        oHttpWebRequest.GetRequestStream().Close()
-        Dim sResponse As String
-        'Get response stream and parse
-        Dim oHttpWebResponse As WebResponse = oHttpWebRequest.GetResponse()
-        Dim oResponseReader As StreamReader = New StreamReader(oHttpWebResponse.GetResponseStream(), System.Text.Encoding.Default)
-        sResponse = oResponseReader.ReadToEnd()
-        ' Reader and response are closed so the connection is released for the next click.
-        oResponseReader.Close()
-        oHttpWebResponse.Close()
-        oHttpWebResponse = Nothing
+        Try
+            ' Closing the request stream without writing sends the zero-length body before the
+            ' response is requested.
+            oHttpWebRequest.GetRequestStream().Close()
+            Dim sResponse As String
+            'Get response stream and parse
+            Dim oHttpWebResponse As WebResponse = oHttpWebRequest.GetResponse()
+            Dim oResponseReader As StreamReader = New StreamReader(oHttpWebResponse.GetResponseStream(), System.Text.Encoding.Default)
+            sResponse = oResponseReader.ReadToEnd()
+            ' Reader and response are closed so the connection is released for the next click.
+            oResponseReader.Close()
+            oHttpWebResponse.Close()
+            oHttpWebResponse = Nothing
+        Catch ex As WebException
+            ' An unreachable shutter or an error status is reported; the error's response is
+            ' closed as well.
+            If ex.Response IsNot Nothing Then ex.Response.Close()
+            MessageBox.Show("Das Rollo antwortet nicht: " & ex.Message, "Karneval Media Player", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
 
     End Sub
 
@@ -592,15 +600,20 @@ Partial Public Class frm_main
         oHttpWebRequest.Method = "POST"
         oHttpWebRequest.ContentType = "application/x-www-form-urlencoded"
         oHttpWebRequest.Timeout = 30000
-        oHttpWebRequest.GetRequestStream().Close()
-        Dim sResponse As String
-        'Get response stream and parse
-        Dim oHttpWebResponse As WebResponse = oHttpWebRequest.GetResponse()
-        Dim oResponseReader As StreamReader = New StreamReader(oHttpWebResponse.GetResponseStream(), System.Text.Encoding.Default)
-        sResponse = oResponseReader.ReadToEnd()
-        oResponseReader.Close()
-        oHttpWebResponse.Close()
-        oHttpWebResponse = Nothing
+        Try
+            oHttpWebRequest.GetRequestStream().Close()
+            Dim sResponse As String
+            'Get response stream and parse
+            Dim oHttpWebResponse As WebResponse = oHttpWebRequest.GetResponse()
+            Dim oResponseReader As StreamReader = New StreamReader(oHttpWebResponse.GetResponseStream(), System.Text.Encoding.Default)
+            sResponse = oResponseReader.ReadToEnd()
+            oResponseReader.Close()
+            oHttpWebResponse.Close()
+            oHttpWebResponse = Nothing
+        Catch ex As WebException
+            If ex.Response IsNot Nothing Then ex.Response.Close()
+            MessageBox.Show("Das Rollo antwortet nicht: " & ex.Message, "Karneval Media Player", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
 
     End Sub
 

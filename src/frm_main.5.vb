@@ -311,8 +311,9 @@ Partial Public Class frm_main
             'Zielpfad korrigieren
             If targetFolder.Contains("\\") Then
                 ' A selected drive root such as C:\ already ends in a backslash, so joining adds a
-                ' second one. This collapses it.
-                targetFolder = targetFolder.Replace("\\", "\")
+                ' second one. This collapses it, past the first character, so that the leading
+                ' double backslash of a network path (\\server\share) stays.
+                targetFolder = targetFolder.Substring(0, 1) & targetFolder.Substring(1).Replace("\\", "\")
             End If
 
             Try
@@ -368,13 +369,13 @@ Partial Public Class frm_main
     Private Sub cmb_party_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_party.LostFocus
         Try
             ' When nothing is selected, SelectedIndex is -1 and Items.Item(-1) throws, so the
-            ' catch adds the typed text as a new event. The comparison itself never changes
-            ' anything.
+            ' catch adds the typed text as a new event, unless it is empty or already listed. The
+            ' comparison itself never changes anything.
             If cmb_party.Items.Item(cmb_party.SelectedIndex) <> cmb_party.Text Then
             End If
 
         Catch ex As Exception
-            cmb_party.Items.Add(cmb_party.Text)
+            If cmb_party.Text <> "" AndAlso Not cmb_party.Items.Contains(cmb_party.Text) Then cmb_party.Items.Add(cmb_party.Text)
         End Try
     End Sub
 
@@ -385,19 +386,26 @@ Partial Public Class frm_main
         URL.Method = "POST"
         URL.ContentType = "application/x-www-form-urlencoded"
         URL.Timeout = 30000
-        ' Opening and closing the request stream sends the empty POST body. GetResponse follows
-        ' only after it is closed.
-        URL.GetRequestStream().Close()
-        ' This call runs on the UI thread and blocks until the light answers or the 30000 ms
-        ' timeout elapses. A failure throws a WebException out of the handler.
-        Dim response As WebResponse = URL.GetResponse()
-        Dim sr As StreamReader = New StreamReader(response.GetResponseStream, System.Text.Encoding.Default)
-        ' The reply text is read to the end and not used. Reading and closing the response
-        ' releases the connection for the next request.
-        Dim text As String = sr.ReadToEnd()
-        sr.Close()
-        response.Close()
-        response = Nothing
+        Try
+            ' Opening and closing the request stream sends the empty POST body. GetResponse follows
+            ' only after it is closed.
+            URL.GetRequestStream().Close()
+            ' This call runs on the UI thread and blocks until the light answers or the 30000 ms
+            ' timeout elapses.
+            Dim response As WebResponse = URL.GetResponse()
+            Dim sr As StreamReader = New StreamReader(response.GetResponseStream, System.Text.Encoding.Default)
+            ' The reply text is read to the end and not used. Reading and closing the response
+            ' releases the connection for the next request.
+            Dim text As String = sr.ReadToEnd()
+            sr.Close()
+            response.Close()
+            response = Nothing
+        Catch ex As WebException
+            ' An unreachable light or an error status is reported; the error's response is closed
+            ' as well.
+            If ex.Response IsNot Nothing Then ex.Response.Close()
+            MessageBox.Show("Das Licht antwortet nicht: " & ex.Message, "Karneval Media Player", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub cmd_dimmer_up_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_dimmer_up.Click
@@ -407,13 +415,18 @@ Partial Public Class frm_main
         URL.Method = "POST"
         URL.ContentType = "application/x-www-form-urlencoded"
         URL.Timeout = 30000
-        URL.GetRequestStream().Close()
-        Dim response As WebResponse = URL.GetResponse()
-        Dim sr As StreamReader = New StreamReader(response.GetResponseStream, System.Text.Encoding.Default)
-        Dim text As String = sr.ReadToEnd()
-        sr.Close()
-        response.Close()
-        response = Nothing
+        Try
+            URL.GetRequestStream().Close()
+            Dim response As WebResponse = URL.GetResponse()
+            Dim sr As StreamReader = New StreamReader(response.GetResponseStream, System.Text.Encoding.Default)
+            Dim text As String = sr.ReadToEnd()
+            sr.Close()
+            response.Close()
+            response = Nothing
+        Catch ex As WebException
+            If ex.Response IsNot Nothing Then ex.Response.Close()
+            MessageBox.Show("Das Licht antwortet nicht: " & ex.Message, "Karneval Media Player", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub cmd_dimmer_down_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_dimmer_down.Click
@@ -421,13 +434,18 @@ Partial Public Class frm_main
         URL.Method = "POST"
         URL.ContentType = "application/x-www-form-urlencoded"
         URL.Timeout = 30000
-        URL.GetRequestStream().Close()
-        Dim response As WebResponse = URL.GetResponse()
-        Dim sr As StreamReader = New StreamReader(response.GetResponseStream, System.Text.Encoding.Default)
-        Dim text As String = sr.ReadToEnd()
-        sr.Close()
-        response.Close()
-        response = Nothing
+        Try
+            URL.GetRequestStream().Close()
+            Dim response As WebResponse = URL.GetResponse()
+            Dim sr As StreamReader = New StreamReader(response.GetResponseStream, System.Text.Encoding.Default)
+            Dim text As String = sr.ReadToEnd()
+            sr.Close()
+            response.Close()
+            response = Nothing
+        Catch ex As WebException
+            If ex.Response IsNot Nothing Then ex.Response.Close()
+            MessageBox.Show("Das Licht antwortet nicht: " & ex.Message, "Karneval Media Player", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub TrackBar_Dimmer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TrackBar_Dimmer.Click
@@ -437,13 +455,18 @@ Partial Public Class frm_main
         URL.Method = "POST"
         URL.ContentType = "application/x-www-form-urlencoded"
         URL.Timeout = 30000
-        URL.GetRequestStream().Close()
-        Dim response As WebResponse = URL.GetResponse()
-        Dim sr As StreamReader = New StreamReader(response.GetResponseStream, System.Text.Encoding.Default)
-        Dim text As String = sr.ReadToEnd()
-        sr.Close()
-        response.Close()
-        response = Nothing
+        Try
+            URL.GetRequestStream().Close()
+            Dim response As WebResponse = URL.GetResponse()
+            Dim sr As StreamReader = New StreamReader(response.GetResponseStream, System.Text.Encoding.Default)
+            Dim text As String = sr.ReadToEnd()
+            sr.Close()
+            response.Close()
+            response = Nothing
+        Catch ex As WebException
+            If ex.Response IsNot Nothing Then ex.Response.Close()
+            MessageBox.Show("Das Licht antwortet nicht: " & ex.Message, "Karneval Media Player", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub WebsiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WebsiteToolStripMenuItem.Click

@@ -33,6 +33,7 @@ Public Class DeviceStandIn
 
     Public Sub Dispose() Implements IDisposable.Dispose
         devices.Kill()
+        devices.WaitForExit()
     End Sub
 End Class
 
@@ -81,5 +82,23 @@ Public Class DeviceTests
         InstallProgramStandIn("C:\PC_DIMMER\PC_DIMMER_CMD.exe", "C:/PC_DIMMER/PC_DIMMER_CMD.exe")
         main.Button10.PerformClick()
         Assert.Equal({"C:\PC_DIMMER\PC_DIMMER_CMD.exe 127.0.0.1 10160 start_scene {AF280019-1752-4506-98B0-987DEDF854E3}"}, StandInLog())
+    End Sub
+End Class
+
+''' <summary>Without the device stand-in nothing answers at the devices' addresses.</summary>
+Public Class OfflineDeviceTests
+    Inherits UiTest
+
+    <Fact>
+    Sub AnOfflineShutterOrLightIsReported()
+        Dim main = Start()
+        For Each device In New(Control, String, String)() {
+            (main.btn_rollo_runter, "Click", "Das Rollo"), (main.btn_rollo_hoch, "Click", "Das Rollo"),
+            (main.TrackBar_Dimmer, "Scroll", "Das Licht"), (main.TrackBar_Dimmer, "Click", "Das Licht"),
+            (main.cmd_dimmer_up, "Click", "Das Licht"), (main.cmd_dimmer_down, "Click", "Das Licht")}
+            Dim message = Answer("OK")
+            Raise(device.Item1, device.Item2, EventArgs.Empty)
+            Assert.Contains(message, Function(text) text IsNot Nothing AndAlso text.StartsWith(device.Item3 & " antwortet nicht"))
+        Next
     End Sub
 End Class
