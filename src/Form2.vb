@@ -1,7 +1,7 @@
 Public Class Form2
     Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Text = "Karneval Media Player | Version: " + wasauchimmer.aktuellversion_global + " | Lizenz"
-        lbl_version.Text = "Version: " + wasauchimmer.aktuellversion_global
+        Me.Text = "Karneval Media Player | Version: " + SharedState.aktuellversion_global + " | Lizenz"
+        lbl_version.Text = "Version: " + SharedState.aktuellversion_global
     End Sub
 
     Private Sub btn_zurueck_Click(sender As Object, e As EventArgs) Handles btn_zurueck.Click

@@ -17,7 +17,7 @@ Public Class Form3
     End Sub
 
     Private Sub Form3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Text = "Karneval Media Player | Version: " + wasauchimmer.aktuellversion_global + " | Liste anpassen"
+        Me.Text = "Karneval Media Player | Version: " + SharedState.aktuellversion_global + " | Liste anpassen"
 
         Dim filePath As String = "C:\KMP\Veranstaltungen.ver"
 

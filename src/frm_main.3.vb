@@ -7,18 +7,18 @@ Partial Public Class frm_main
     Inherits Form
 
     Private Sub cmd_beamer_1_Click(sender As Object, e As EventArgs) Handles cmd_beamer_1.Click
-        Select Case wasauchimmer.beamermode
+        Select Case SharedState.beamermode
             Case "No"
-                wasauchimmer.beamermode = "Yes"
+                SharedState.beamermode = "Yes"
                 cmd_beamer_1.BackColor = Color.Green
             Case "Yes"
-                wasauchimmer.beamermode = "No"
+                SharedState.beamermode = "No"
                 cmd_beamer_1.BackColor = Color.Red
         End Select
 
         ' Fullscreen only changes while player 1 is playing. Otherwise only the flag and the
         ' button colour change.
-        Select Case wasauchimmer.beamermode
+        Select Case SharedState.beamermode
             Case "Yes"
                 If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying Then
                     Dim mainScreen As Screen = Screen.PrimaryScreen
@@ -122,7 +122,7 @@ Partial Public Class frm_main
     Private Sub TrackBar1_ValueChanged(sender As Object, e As EventArgs) Handles TrackBar1.ValueChanged
         ' In "Muted" mode the slider still stores its new volume, but mute stays on. When muting
         ' ends, the last slider level is already in place.
-        If wasauchimmer.mutemode = "Muted" Then
+        If SharedState.mutemode = "Muted" Then
             cmd_mute.BackColor = Color.Green
             AxWindowsMediaPlayer1.settings.volume = TrackBar1.Value
             AxWindowsMediaPlayer1.settings.mute = True
@@ -202,9 +202,9 @@ Partial Public Class frm_main
         Dim x As Integer
         Dim y As Integer
 
-        Select Case wasauchimmer.extended
+        Select Case SharedState.extended
             Case "Minimiert"
-                wasauchimmer.extended = "Ausklappen"
+                SharedState.extended = "Ausklappen"
                 Me.btn_extend.Text = "<"
                 ' The width switches between 1630 (expanded) and 1355, and the height stays at
                 ' 887. On a 1920×1080 screen the expanded form ends up at x = (1920 − 1630) \ 2 =
@@ -214,7 +214,7 @@ Partial Public Class frm_main
                 y = (SystemInformation.PrimaryMonitorSize.Height - Me.Height) \ 2
                 Me.Location = New Point(x, y)
             Case "Ausklappen"
-                wasauchimmer.extended = "Minimiert"
+                SharedState.extended = "Minimiert"
                 Me.btn_extend.Text = ">"
                 Me.Size = New Size(1355, 887)
                 x = (SystemInformation.PrimaryMonitorSize.Width - Me.Width) \ 2
@@ -239,12 +239,12 @@ Partial Public Class frm_main
     Private Sub cmd_shuffle_Click(sender As Object, e As EventArgs) Handles cmd_shuffle.Click
         ' Only the exact values "Aus" and "An" are handled. Any other value in shuffle leaves both
         ' the state and the colour unchanged.
-        Select Case wasauchimmer.shuffle
+        Select Case SharedState.shuffle
             Case "Aus"
-                wasauchimmer.shuffle = "An"
+                SharedState.shuffle = "An"
                 cmd_shuffle.BackColor = Color.Green
             Case "An"
-                wasauchimmer.shuffle = "Aus"
+                SharedState.shuffle = "Aus"
                 cmd_shuffle.BackColor = Color.Red
         End Select
     End Sub
@@ -277,16 +277,16 @@ Partial Public Class frm_main
             ' letter b into them does not switch the projector view.
             If TBTextToSpeech.Focused = True Or TextBox2.Focused = True Or TextBox3.Focused = True Or TextBox4.Focused = True Or TextBox5.Focused = True Or TextBox6.Focused = True Or TextBox7.Focused = True Or TextBox8.Focused = True Or TextBox9.Focused = True Or TextBox10.Focused = True Or TextBox11.Focused = True Or txt_notes_1.Focused = True Or TextBox15.Focused = True Or TextBox32.Focused = True Or TextBox33.Focused = True Or txt_notes_bel.Focused = True Then
             Else
-                Select Case wasauchimmer.beamermode
+                Select Case SharedState.beamermode
                     Case "No"
-                        wasauchimmer.beamermode = "Yes"
+                        SharedState.beamermode = "Yes"
                         cmd_beamer_1.BackColor = Color.Green
                     Case "Yes"
-                        wasauchimmer.beamermode = "No"
+                        SharedState.beamermode = "No"
                         cmd_beamer_1.BackColor = Color.Red
                 End Select
 
-                Select Case wasauchimmer.beamermode
+                Select Case SharedState.beamermode
                     Case "Yes"
                         If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying Then
                             Dim mainScreen As Screen = Screen.PrimaryScreen
@@ -371,12 +371,12 @@ Partial Public Class frm_main
     End Sub
 
     Private Sub btnFade_Click(sender As Object, e As EventArgs)
-        Select Case wasauchimmer.fademode
+        Select Case SharedState.fademode
             Case "No"
-                wasauchimmer.fademode = "Yes"
+                SharedState.fademode = "Yes"
                 btnFade.BackColor = Color.Green
             Case "Yes"
-                wasauchimmer.fademode = "No"
+                SharedState.fademode = "No"
                 btnFade.BackColor = Color.Red
         End Select
     End Sub
@@ -385,12 +385,12 @@ Partial Public Class frm_main
     ''' and "Yes" and colours the button to match.
     ''' </summary>
     Private Sub btnFade_Click_1(sender As Object, e As EventArgs) Handles btnFade.Click
-        Select Case wasauchimmer.fademode
+        Select Case SharedState.fademode
             Case "No"
-                wasauchimmer.fademode = "Yes"
+                SharedState.fademode = "Yes"
                 btnFade.BackColor = Color.Green
             Case "Yes"
-                wasauchimmer.fademode = "No"
+                SharedState.fademode = "No"
                 btnFade.BackColor = Color.Red
         End Select
     End Sub
@@ -398,7 +398,7 @@ Partial Public Class frm_main
         ' While player 1 plays, every tick sets mute again, so "Muted" mode wins over any other
         ' change to the mute setting.
         If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying Then
-            If wasauchimmer.mutemode = "Muted" Then
+            If SharedState.mutemode = "Muted" Then
                 cmd_mute.BackColor = Color.Green
                 AxWindowsMediaPlayer1.settings.mute = True
             End If
@@ -424,7 +424,7 @@ Partial Public Class frm_main
             lbl_rest_fade11.Text = datefade11tl.ToString("mm\:ss")
             'Sound in der Auslaufphase leiser machen
             If pt <= 10 Then
-                If wasauchimmer.fademode = "Yes" Then
+                If SharedState.fademode = "Yes" Then
                     ' Each tick moves both players one volume step in opposite directions, so the
                     ' speed of the crossfade depends on the interval of Timer_fade_test.
                     AxWindowsMediaPlayerFade11.settings.volume = AxWindowsMediaPlayerFade11.settings.volume - 1
@@ -441,7 +441,7 @@ Partial Public Class frm_main
                     ' This also covers the case where nothing is selected. SelectedIndex is then
                     ' -1, and += 1 picks the first song.
                     If ListBox1.SelectedIndex < ListBox1.Items.Count - 1 Then
-                        If wasauchimmer.shuffle = "An" Then
+                        If SharedState.shuffle = "An" Then
                             ' Shuffle draws from the whole list, including the song that is
                             ' playing now, so the same title can be picked again. It only applies
                             ' while the selection is not the last entry.
@@ -487,7 +487,7 @@ Partial Public Class frm_main
                 End If
             End If
         ElseIf AxWindowsMediaPlayerFade11.playState = WMPLib.WMPPlayState.wmppsStopped And AxWindowsMediaPlayerFade22.playState = WMPLib.WMPPlayState.wmppsStopped Then
-            wasauchimmer.playpause_fade11 = "Play"
+            SharedState.playpause_fade11 = "Play"
             cmd_play_fade11.Text = "Play"
             cmd_play_fade11.BackColor = Color.Green
             lbl_duration_fade11.Text = "00:00"
@@ -506,7 +506,7 @@ Partial Public Class frm_main
 
             'Sound in der Auslaufphase leiser machen
             If pt <= 10 Then
-                If wasauchimmer.fademode = "Yes" Then
+                If SharedState.fademode = "Yes" Then
                     AxWindowsMediaPlayerFade22.settings.volume = AxWindowsMediaPlayerFade22.settings.volume - 1
                     TrackBar_fade22.Value = AxWindowsMediaPlayerFade22.settings.volume
                     AxWindowsMediaPlayerFade11.settings.volume = AxWindowsMediaPlayerFade11.settings.volume + 1
@@ -518,7 +518,7 @@ Partial Public Class frm_main
                 If AxWindowsMediaPlayerFade11.playState = WMPLib.WMPPlayState.wmppsUndefined Or
                AxWindowsMediaPlayerFade11.playState = WMPLib.WMPPlayState.wmppsStopped Then
                     If ListBox1.SelectedIndex < ListBox1.Items.Count - 1 Then
-                        If wasauchimmer.shuffle = "An" Then
+                        If SharedState.shuffle = "An" Then
                             Dim SelectRandomItemInteger = New Random().Next(0, ListBox1.Items.Count)
                             ListBox1.SelectedIndex = SelectRandomItemInteger
                         Else
@@ -558,7 +558,7 @@ Partial Public Class frm_main
                 End If
             End If
         ElseIf AxWindowsMediaPlayerFade22.playState = WMPLib.WMPPlayState.wmppsStopped Then
-            wasauchimmer.playpause_fade22 = "Play"
+            SharedState.playpause_fade22 = "Play"
             cmd_play_fade22.Text = "Play"
             cmd_play_fade22.BackColor = Color.Green
             lbl_duration_fade22.Text = "00:00"

@@ -618,7 +618,7 @@ Partial Public Class frm_main
     End Sub
 
     Private Sub frm_main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Text = "Karneval Media Player | Version: " + wasauchimmer.aktuellversion_global
+        Me.Text = "Karneval Media Player | Version: " + SharedState.aktuellversion_global
 
         ' The events come from the file that Form3 edits and Speichern writes. Without it the
         ' list starts empty.

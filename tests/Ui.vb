@@ -21,7 +21,7 @@ Friend Module Ui
         My.MyProject.Forms.Form3 = Nothing
         Environment.CurrentDirectory = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "kmp-" & Guid.NewGuid().ToString("N"))).FullName
         If eventList IsNot Nothing Then File.WriteAllText("C:\KMP\Veranstaltungen.ver", eventList)
-        GetType(wasauchimmer).TypeInitializer.Invoke(Nothing, Nothing)
+        GetType(SharedState).TypeInitializer.Invoke(Nothing, Nothing)
         Dim main = My.MyProject.Forms.frm_main
         main.Show()
         Pump(100)

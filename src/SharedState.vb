@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The state that the windows share. Each flag holds the word its buttons switch on.
 ''' </summary>
-Module wasauchimmer
+Module SharedState
     Public aktuellversion_global As String = "1.0"
 
     Public beamermode As String = "No"
