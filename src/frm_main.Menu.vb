@@ -154,12 +154,12 @@ Partial Public Class frm_main
     End Sub
 
     Private Sub LadenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LadenToolStripMenuItem.Click
-        Dim sfd As New OpenFileDialog
-        sfd.Title = "Veranstaltung laden..."
-        sfd.Filter = "butte files (*.butte)|*.butte"
-        sfd.InitialDirectory = "C:\KMP\" & cmb_year.Text & "\" & cmb_party.Text
-        sfd.FileName = cmb_party.Text
-        If sfd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+        Dim ofd As New OpenFileDialog
+        ofd.Title = "Veranstaltung laden..."
+        ofd.Filter = "butte files (*.butte)|*.butte"
+        ofd.InitialDirectory = "C:\KMP\" & cmb_year.Text & "\" & cmb_party.Text
+        ofd.FileName = cmb_party.Text
+        If ofd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' Every loaded field is cleared first because the loop below only appends. A key
             ' missing from the file leaves its field empty rather than keeping the old value.
             txt_notes_1.Clear()
@@ -196,7 +196,7 @@ Partial Public Class frm_main
             TBTextToSpeech.Clear()
 
             Dim line As String
-            For Each line In File.ReadAllLines(sfd.FileName)
+            For Each line In File.ReadAllLines(ofd.FileName)
                 ' Select Case True runs only the first case whose prefix matches. Every key ends
                 ' in a colon, so "Zugabe1:" never matches a "Zugabe10:" line and "TextBox1" keys
                 ' cannot catch "TextBox10". Lines with no known key are skipped.
@@ -333,33 +333,33 @@ Partial Public Class frm_main
         Select Case extended
             Case "Minimiert"
 
-                Dim vertical As Integer
-                Dim horizontal As Integer
+                Dim x As Integer
+                Dim y As Integer
 
                 extended = "Ausklappen"
                 btn_extend.Text = "<"
                 Me.Size = New System.Drawing.Size(1630, 987)
 
-                ' vertical is the x offset and horizontal the y offset that centre the window on
-                ' the primary screen. On a 1920 x 1080 screen: (1920 - 1630) \ 2 = 145 and (1080 -
-                ' 987) \ 2 = 46. Integer division drops an odd pixel.
-                vertical = (SystemInformation.PrimaryMonitorSize.Width - Me.Width) \ 2
-                horizontal = (SystemInformation.PrimaryMonitorSize.Height - Me.Height) \ 2
-                Me.Location = New System.Drawing.Point(vertical, horizontal)
+                ' x and y centre the window on the primary screen. On a 1920 x 1080 screen:
+                ' (1920 - 1630) \ 2 = 145 and (1080 - 987) \ 2 = 46. Integer division drops an odd
+                ' pixel.
+                x = (SystemInformation.PrimaryMonitorSize.Width - Me.Width) \ 2
+                y = (SystemInformation.PrimaryMonitorSize.Height - Me.Height) \ 2
+                Me.Location = New System.Drawing.Point(x, y)
 
             Case "Ausklappen"
 
-                Dim vertical As Integer
-                Dim horizontal As Integer
+                Dim x As Integer
+                Dim y As Integer
 
                 extended = "Minimiert"
                 btn_extend.Text = ">"
                 ' Collapsing changes only the width. The height is 987 in both states.
                 Me.Size = New System.Drawing.Size(1355, 987)
 
-                vertical = (SystemInformation.PrimaryMonitorSize.Width - Me.Width) \ 2
-                horizontal = (SystemInformation.PrimaryMonitorSize.Height - Me.Height) \ 2
-                Me.Location = New System.Drawing.Point(vertical, horizontal)
+                x = (SystemInformation.PrimaryMonitorSize.Width - Me.Width) \ 2
+                y = (SystemInformation.PrimaryMonitorSize.Height - Me.Height) \ 2
+                Me.Location = New System.Drawing.Point(x, y)
 
         End Select
 
@@ -382,17 +382,17 @@ Partial Public Class frm_main
     Private Sub TrackBar_Dimmer_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles TrackBar_Dimmer.Scroll
         ' The brightness is the trackbar value placed in the query string. The request body stays
         ' empty.
-        Dim URL As WebRequest = System.Net.WebRequest.Create("http://" & System.Configuration.ConfigurationManager.AppSettings("AdresseDimmer") & "/light/0?brightness=" & (TrackBar_Dimmer.Value))
-        URL.Method = "POST"
-        URL.ContentType = "application/x-www-form-urlencoded"
-        URL.Timeout = 30000
+        Dim request As WebRequest = System.Net.WebRequest.Create("http://" & System.Configuration.ConfigurationManager.AppSettings("AdresseDimmer") & "/light/0?brightness=" & (TrackBar_Dimmer.Value))
+        request.Method = "POST"
+        request.ContentType = "application/x-www-form-urlencoded"
+        request.Timeout = 30000
         Try
             ' Opening and closing the request stream sends the empty POST body. GetResponse follows
             ' only after it is closed.
-            URL.GetRequestStream().Close()
+            request.GetRequestStream().Close()
             ' This call runs on the UI thread and blocks until the light answers or the 30000 ms
             ' timeout elapses.
-            Dim response As WebResponse = URL.GetResponse()
+            Dim response As WebResponse = request.GetResponse()
             Dim sr As StreamReader = New StreamReader(response.GetResponseStream, System.Text.Encoding.Default)
             ' The reply text is read to the end and not used. Reading and closing the response
             ' releases the connection for the next request.
@@ -411,13 +411,13 @@ Partial Public Class frm_main
     Private Sub cmd_dimmer_up_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_dimmer_up.Click
         ' This sends a fixed brightness of 100 with a transition parameter. The trackbar position
         ' is not changed.
-        Dim URL As WebRequest = System.Net.WebRequest.Create("http://" & System.Configuration.ConfigurationManager.AppSettings("AdresseDimmer") & "/light/0?brightness=100&transition=5000")
-        URL.Method = "POST"
-        URL.ContentType = "application/x-www-form-urlencoded"
-        URL.Timeout = 30000
+        Dim request As WebRequest = System.Net.WebRequest.Create("http://" & System.Configuration.ConfigurationManager.AppSettings("AdresseDimmer") & "/light/0?brightness=100&transition=5000")
+        request.Method = "POST"
+        request.ContentType = "application/x-www-form-urlencoded"
+        request.Timeout = 30000
         Try
-            URL.GetRequestStream().Close()
-            Dim response As WebResponse = URL.GetResponse()
+            request.GetRequestStream().Close()
+            Dim response As WebResponse = request.GetResponse()
             Dim sr As StreamReader = New StreamReader(response.GetResponseStream, System.Text.Encoding.Default)
             Dim text As String = sr.ReadToEnd()
             sr.Close()
@@ -430,13 +430,13 @@ Partial Public Class frm_main
     End Sub
 
     Private Sub cmd_dimmer_down_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_dimmer_down.Click
-        Dim URL As WebRequest = System.Net.WebRequest.Create("http://" & System.Configuration.ConfigurationManager.AppSettings("AdresseDimmer") & "/light/0?brightness=1&transition=2000")
-        URL.Method = "POST"
-        URL.ContentType = "application/x-www-form-urlencoded"
-        URL.Timeout = 30000
+        Dim request As WebRequest = System.Net.WebRequest.Create("http://" & System.Configuration.ConfigurationManager.AppSettings("AdresseDimmer") & "/light/0?brightness=1&transition=2000")
+        request.Method = "POST"
+        request.ContentType = "application/x-www-form-urlencoded"
+        request.Timeout = 30000
         Try
-            URL.GetRequestStream().Close()
-            Dim response As WebResponse = URL.GetResponse()
+            request.GetRequestStream().Close()
+            Dim response As WebResponse = request.GetResponse()
             Dim sr As StreamReader = New StreamReader(response.GetResponseStream, System.Text.Encoding.Default)
             Dim text As String = sr.ReadToEnd()
             sr.Close()
@@ -451,13 +451,13 @@ Partial Public Class frm_main
     Private Sub TrackBar_Dimmer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TrackBar_Dimmer.Click
         ' This is the same request as the Scroll handler, so a click without dragging also sends
         ' the current value.
-        Dim URL As WebRequest = System.Net.WebRequest.Create("http://" & System.Configuration.ConfigurationManager.AppSettings("AdresseDimmer") & "/light/0?brightness=" & (TrackBar_Dimmer.Value))
-        URL.Method = "POST"
-        URL.ContentType = "application/x-www-form-urlencoded"
-        URL.Timeout = 30000
+        Dim request As WebRequest = System.Net.WebRequest.Create("http://" & System.Configuration.ConfigurationManager.AppSettings("AdresseDimmer") & "/light/0?brightness=" & (TrackBar_Dimmer.Value))
+        request.Method = "POST"
+        request.ContentType = "application/x-www-form-urlencoded"
+        request.Timeout = 30000
         Try
-            URL.GetRequestStream().Close()
-            Dim response As WebResponse = URL.GetResponse()
+            request.GetRequestStream().Close()
+            Dim response As WebResponse = request.GetResponse()
             Dim sr As StreamReader = New StreamReader(response.GetResponseStream, System.Text.Encoding.Default)
             Dim text As String = sr.ReadToEnd()
             sr.Close()
