@@ -26,7 +26,7 @@ Public Class Form3
             Dim line As String
             Dim lines As String() = System.IO.File.ReadAllLines(filePath)
             For Each line In lines
-                If line.StartsWith(line) = line.StartsWith("Veranstaltungen:") Then
+                If line.StartsWith("Veranstaltungen:") Then
                     ' "Veranstaltungen:" is 16 characters, so "Veranstaltungen:Umzug" becomes
                     ' "Umzug".
                     line = line.Remove(0, 16)

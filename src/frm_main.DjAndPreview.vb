@@ -73,7 +73,7 @@ Partial Public Class frm_main
                                 ' A missing file leaves the player untouched and the button
                                 ' offering Play.
                                 MessageBox.Show("Diese Datei gibt es so leider nicht mehr!" +
-                            Microsoft.VisualBasic.vbNewLine + "Bitte Dateinamen und Pfad überprüfen!", "Karneval Media Player",
+                            vbNewLine + "Bitte Dateinamen und Pfad überprüfen!", "Karneval Media Player",
                             MessageBoxButtons.OK)
                                 playpause_fade11 = "Play"
                                 cmd_play_fade11.Text = "Play"
@@ -137,7 +137,7 @@ Partial Public Class frm_main
 
                         Else
                             MessageBox.Show("Diese Datei gibt es so leider nicht mehr!" +
-                        Microsoft.VisualBasic.vbNewLine + "Bitte Dateinamen und Pfad überprüfen!", "Karneval Media Player",
+                        vbNewLine + "Bitte Dateinamen und Pfad überprüfen!", "Karneval Media Player",
                         MessageBoxButtons.OK)
                             playpause_fade11 = "Play"
                             cmd_play_fade11.Text = "Play"
@@ -253,7 +253,7 @@ Partial Public Class frm_main
 
                             Else
                                 MessageBox.Show("Diese Datei gibt es so leider nicht mehr!" +
-                            Microsoft.VisualBasic.vbNewLine + "Bitte Dateinamen und Pfad überprüfen!", "Karneval Media Player",
+                            vbNewLine + "Bitte Dateinamen und Pfad überprüfen!", "Karneval Media Player",
                             MessageBoxButtons.OK)
                                 playpause_fade22 = "Play"
                                 cmd_play_fade22.Text = "Play"
@@ -314,7 +314,7 @@ Partial Public Class frm_main
 
                         Else
                             MessageBox.Show("Diese Datei gibt es so leider nicht mehr!" +
-                        Microsoft.VisualBasic.vbNewLine + "Bitte Dateinamen und Pfad überprüfen!", "Karneval Media Player",
+                        vbNewLine + "Bitte Dateinamen und Pfad überprüfen!", "Karneval Media Player",
                         MessageBoxButtons.OK)
                             playpause_fade22 = "Play"
                             cmd_play_fade22.Text = "Play"
@@ -423,7 +423,7 @@ Partial Public Class frm_main
 
     Private Sub btn_play_test_Click_1(sender As Object, e As EventArgs) Handles btn_play_test.Click
         ' An empty title label means no file has been opened into the preview player yet.
-        If lbl_lied_reinhoeren.Text.ToString = "" Then Exit Sub
+        If lbl_lied_reinhoeren.Text = "" Then Exit Sub
         ' playpause_reinhören holds the action the preview button offers next, in the same way as
         ' the two main players.
         Select Case playpause_reinhören
@@ -510,7 +510,7 @@ Partial Public Class frm_main
     Private Sub ReinhörenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ReinhörenToolStripMenuItem.Click
         If ListBox1.SelectedIndex = -1 Then
             MessageBox.Show("Es ist nichts ausgewählt." +
-                            Microsoft.VisualBasic.vbNewLine + "Bitte erst einen Titel auswählen!", "Karneval Media Player",
+                            vbNewLine + "Bitte erst einen Titel auswählen!", "Karneval Media Player",
                             MessageBoxButtons.OK)
         Else
             If File.Exists(ListBox1.SelectedItem) Then
@@ -531,7 +531,7 @@ Partial Public Class frm_main
 
             Else
                 MessageBox.Show("Die Datei scheint es dort nicht mehr zu geben." +
-                            Microsoft.VisualBasic.vbNewLine + "Oder der Pfad hat sich geändert", "Karneval Media Player",
+                            vbNewLine + "Oder der Pfad hat sich geändert", "Karneval Media Player",
                             MessageBoxButtons.OK)
             End If
         End If
@@ -541,7 +541,7 @@ Partial Public Class frm_main
     Private Sub EintragLöschenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EintragLöschenToolStripMenuItem.Click
         If ListBox1.SelectedIndex = -1 Then
             MessageBox.Show("Es ist nichts ausgewählt." +
-                            Microsoft.VisualBasic.vbNewLine + "Bitte erst einen Titel auswählen!", "Karneval Media Player",
+                            vbNewLine + "Bitte erst einen Titel auswählen!", "Karneval Media Player",
                             MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             ' Only the selected entry is removed. Files on disk are not touched.
@@ -564,7 +564,7 @@ Partial Public Class frm_main
     End Sub
     Private Sub btn_rollo_runter_Click(sender As Object, e As EventArgs) Handles btn_rollo_runter.Click
         ' The command travels in the query string. The POST carries an empty body.
-        Dim uri As [String] = "http://" & System.Configuration.ConfigurationManager.AppSettings("AdresseRollo") & "/roller/0?go=close"
+        Dim uri As String = "http://" & System.Configuration.ConfigurationManager.AppSettings("AdresseRollo") & "/roller/0?go=close"
         Dim oHttpWebRequest As WebRequest = WebRequest.Create(uri)
         oHttpWebRequest.Method = "POST"
         oHttpWebRequest.ContentType = "application/x-www-form-urlencoded"
@@ -595,7 +595,7 @@ Partial Public Class frm_main
 
     Private Sub btn_rollo_hoch_Click(sender As Object, e As EventArgs) Handles btn_rollo_hoch.Click
         ' Same request as for lowering, with go=open.
-        Dim uri As [String] = "http://" & System.Configuration.ConfigurationManager.AppSettings("AdresseRollo") & "/roller/0?go=open"
+        Dim uri As String = "http://" & System.Configuration.ConfigurationManager.AppSettings("AdresseRollo") & "/roller/0?go=open"
         Dim oHttpWebRequest As WebRequest = WebRequest.Create(uri)
         oHttpWebRequest.Method = "POST"
         oHttpWebRequest.ContentType = "application/x-www-form-urlencoded"

@@ -1,6 +1,4 @@
 Imports System.IO
-Imports System.Security.Cryptography
-Imports System.Drawing.Drawing2D
 
 
 Partial Public Class frm_main
@@ -313,18 +311,17 @@ Partial Public Class frm_main
 
     Private Sub PfadÖffnenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PfadÖffnenToolStripMenuItem.Click
         If ListBox1.SelectedIndex = -1 Then
-            MessageBox.Show("Es ist nichts ausgewählt." + Chr(13) + Chr(10) + "Bitte erst einen Titel auswählen!", "Karneval Media Player")
+            MessageBox.Show("Es ist nichts ausgewählt." + vbCrLf + "Bitte erst einen Titel auswählen!", "Karneval Media Player")
             Exit Sub
         End If
 
-        Dim helpeString = CStr(ListBox1.SelectedItem)
         ' The folder is only opened when the file still exists at the stored path. Otherwise the
         ' user gets a message.
-        If (System.IO.File.Exists(helpeString) = True) Then
+        If (System.IO.File.Exists(CStr(ListBox1.SelectedItem)) = True) Then
             Dim sDirectory As String = My.Computer.FileSystem.GetFileInfo(ListBox1.SelectedItem).DirectoryName
             Process.Start("explorer.exe", sDirectory)
         Else
-            MessageBox.Show("Die Datei scheint es dort nicht mehr zu geben." + Chr(13) + Chr(10) + "Oder der Pfad hat sich geändert", "Karneval Media Player")
+            MessageBox.Show("Die Datei scheint es dort nicht mehr zu geben." + vbCrLf + "Oder der Pfad hat sich geändert", "Karneval Media Player")
         End If
     End Sub
 
@@ -410,17 +407,17 @@ Partial Public Class frm_main
         Dim pt As Integer
 
         If AxWindowsMediaPlayerFade11.playState = WMPLib.WMPPlayState.wmppsPlaying Then
-            Dim datedurfade11 As TimeSpan = TimeSpan.FromSeconds(Convert.ToDouble(AxWindowsMediaPlayerFade11.currentMedia.duration))
+            Dim datedurfade11 As TimeSpan = TimeSpan.FromSeconds(AxWindowsMediaPlayerFade11.currentMedia.duration)
             ' The "mm\:ss" format shows only the minutes part below one hour, so 3725 s is shown
             ' as "02:05".
             lbl_duration_fade11.Text = datedurfade11.ToString("mm\:ss")
-            Dim datefade11 As TimeSpan = TimeSpan.FromSeconds(Convert.ToDouble(AxWindowsMediaPlayerFade11.Ctlcontrols.currentPosition))
+            Dim datefade11 As TimeSpan = TimeSpan.FromSeconds(AxWindowsMediaPlayerFade11.Ctlcontrols.currentPosition)
             lbl_cur_pos_fade11.Text = datefade11.ToString("mm\:ss")
             ' pt is the remaining time rounded to whole seconds, for example 200.4 − 190.8 = 9.6,
             ' which gives 10 and so already counts as the fade phase. Math.Round rounds halves to
             ' even, so 10.5 gives 10 as well.
             pt = Math.Round((AxWindowsMediaPlayerFade11.currentMedia.duration - AxWindowsMediaPlayerFade11.Ctlcontrols.currentPosition))
-            Dim datefade11tl As TimeSpan = TimeSpan.FromSeconds(Convert.ToDouble(pt))
+            Dim datefade11tl As TimeSpan = TimeSpan.FromSeconds(pt)
             lbl_rest_fade11.Text = datefade11tl.ToString("mm\:ss")
             'Sound in der Auslaufphase leiser machen
             If pt <= 10 Then
@@ -496,12 +493,12 @@ Partial Public Class frm_main
         End If
 
         If AxWindowsMediaPlayerFade22.playState = WMPLib.WMPPlayState.wmppsPlaying Then
-            Dim datedurfade22 As TimeSpan = TimeSpan.FromSeconds(Convert.ToDouble(AxWindowsMediaPlayerFade22.currentMedia.duration))
+            Dim datedurfade22 As TimeSpan = TimeSpan.FromSeconds(AxWindowsMediaPlayerFade22.currentMedia.duration)
             lbl_duration_fade22.Text = datedurfade22.ToString("mm\:ss")
-            Dim datefade22 As TimeSpan = TimeSpan.FromSeconds(Convert.ToDouble(AxWindowsMediaPlayerFade22.Ctlcontrols.currentPosition))
+            Dim datefade22 As TimeSpan = TimeSpan.FromSeconds(AxWindowsMediaPlayerFade22.Ctlcontrols.currentPosition)
             lbl_cur_pos_fade22.Text = datefade22.ToString("mm\:ss")
             pt = Math.Round((AxWindowsMediaPlayerFade22.currentMedia.duration - AxWindowsMediaPlayerFade22.Ctlcontrols.currentPosition))
-            Dim datefade22tl As TimeSpan = TimeSpan.FromSeconds(Convert.ToDouble(pt))
+            Dim datefade22tl As TimeSpan = TimeSpan.FromSeconds(pt)
             lbl_rest_fade22.Text = datefade22tl.ToString("mm\:ss")
 
             'Sound in der Auslaufphase leiser machen

@@ -1,7 +1,6 @@
 Option Explicit On
 
 Imports WMPLib
-Imports System.Media
 Partial Public Class frm_main
     Inherits Form
 
@@ -16,19 +15,19 @@ Partial Public Class frm_main
             Dim rest As TimeSpan
 
 
-            dsecs = TimeSpan.FromSeconds(Convert.ToDouble(AxWindowsMediaPlayer1.currentMedia.duration))
+            dsecs = TimeSpan.FromSeconds(AxWindowsMediaPlayer1.currentMedia.duration)
             ' The colon is escaped because TimeSpan custom format strings only accept literal
             ' characters when they are escaped.
             lbl_p1_duration.Text = dsecs.ToString("mm\:ss")
 
-            CurPos = TimeSpan.FromSeconds(Convert.ToDouble(AxWindowsMediaPlayer1.Ctlcontrols.currentPosition))
+            CurPos = TimeSpan.FromSeconds(AxWindowsMediaPlayer1.Ctlcontrols.currentPosition)
             lbl_curpos.Text = CurPos.ToString("mm\:ss")
 
             Dim dbauer As Integer
             ' The Double difference is rounded into an Integer. For example, 200.0 - 12.6 = 187.4
             ' becomes 187 s, which displays as "03:07".
             dbauer = (AxWindowsMediaPlayer1.currentMedia.duration) - (AxWindowsMediaPlayer1.Ctlcontrols.currentPosition)
-            rest = TimeSpan.FromSeconds(Convert.ToDouble(dbauer))
+            rest = TimeSpan.FromSeconds(dbauer)
 
             lbl_rest.Text = rest.ToString("mm\:ss")
 
@@ -59,15 +58,15 @@ Partial Public Class frm_main
             Dim rest2 As TimeSpan
 
 
-            dsecs2 = TimeSpan.FromSeconds(Convert.ToDouble(AxWindowsMediaPlayer2.currentMedia.duration))
+            dsecs2 = TimeSpan.FromSeconds(AxWindowsMediaPlayer2.currentMedia.duration)
             lbl_p2_duration.Text = dsecs2.ToString("mm\:ss")
 
-            CurPos2 = TimeSpan.FromSeconds(Convert.ToDouble(AxWindowsMediaPlayer2.Ctlcontrols.currentPosition))
+            CurPos2 = TimeSpan.FromSeconds(AxWindowsMediaPlayer2.Ctlcontrols.currentPosition)
             lbl_curpos2.Text = CurPos2.ToString("mm\:ss")
 
             Dim dbauer2 As Integer
             dbauer2 = (AxWindowsMediaPlayer2.currentMedia.duration) - (AxWindowsMediaPlayer2.Ctlcontrols.currentPosition)
-            rest2 = TimeSpan.FromSeconds(Convert.ToDouble(dbauer2))
+            rest2 = TimeSpan.FromSeconds(dbauer2)
 
             lbl_rest2.Text = rest2.ToString("mm\:ss")
         ElseIf AxWindowsMediaPlayer2.playState = WMPPlayState.wmppsStopped Then
@@ -85,15 +84,15 @@ Partial Public Class frm_main
             Dim rest3 As TimeSpan
 
 
-            dsecs3 = TimeSpan.FromSeconds(Convert.ToDouble(AxWindowsMediaPlayer3.currentMedia.duration))
+            dsecs3 = TimeSpan.FromSeconds(AxWindowsMediaPlayer3.currentMedia.duration)
             lbl_p3_duration.Text = dsecs3.ToString("mm\:ss")
 
-            CurPos3 = TimeSpan.FromSeconds(Convert.ToDouble(AxWindowsMediaPlayer3.Ctlcontrols.currentPosition))
+            CurPos3 = TimeSpan.FromSeconds(AxWindowsMediaPlayer3.Ctlcontrols.currentPosition)
             lbl_curpos3.Text = CurPos3.ToString("mm\:ss")
 
             Dim dbauer3 As Integer
             dbauer3 = (AxWindowsMediaPlayer3.currentMedia.duration) - (AxWindowsMediaPlayer3.Ctlcontrols.currentPosition)
-            rest3 = TimeSpan.FromSeconds(Convert.ToDouble(dbauer3))
+            rest3 = TimeSpan.FromSeconds(dbauer3)
 
             lbl_rest3.Text = rest3.ToString("mm\:ss")
         ElseIf AxWindowsMediaPlayer3.playState = WMPPlayState.wmppsStopped Then
@@ -111,15 +110,15 @@ Partial Public Class frm_main
             Dim rest4 As TimeSpan
 
 
-            dsecs4 = TimeSpan.FromSeconds(Convert.ToDouble(AxWindowsMediaPlayer4.currentMedia.duration))
+            dsecs4 = TimeSpan.FromSeconds(AxWindowsMediaPlayer4.currentMedia.duration)
             lbl_p4_duration.Text = dsecs4.ToString("mm\:ss")
 
-            CurPos4 = TimeSpan.FromSeconds(Convert.ToDouble(AxWindowsMediaPlayer4.Ctlcontrols.currentPosition))
+            CurPos4 = TimeSpan.FromSeconds(AxWindowsMediaPlayer4.Ctlcontrols.currentPosition)
             lbl_curpos4.Text = CurPos4.ToString("mm\:ss")
 
             Dim dbauer4 As Integer
             dbauer4 = (AxWindowsMediaPlayer4.currentMedia.duration) - (AxWindowsMediaPlayer4.Ctlcontrols.currentPosition)
-            rest4 = TimeSpan.FromSeconds(Convert.ToDouble(dbauer4))
+            rest4 = TimeSpan.FromSeconds(dbauer4)
 
             lbl_rest4.Text = rest4.ToString("mm\:ss")
         ElseIf AxWindowsMediaPlayer4.playState = WMPPlayState.wmppsStopped Then
@@ -139,15 +138,15 @@ Partial Public Class frm_main
             Dim rest5 As TimeSpan
 
 
-            dsecs5 = TimeSpan.FromSeconds(Convert.ToDouble(AxWindowsMediaPlayer5.currentMedia.duration))
+            dsecs5 = TimeSpan.FromSeconds(AxWindowsMediaPlayer5.currentMedia.duration)
             lbl_p5_duration.Text = dsecs5.ToString("mm\:ss")
 
-            CurPos5 = TimeSpan.FromSeconds(Convert.ToDouble(AxWindowsMediaPlayer5.Ctlcontrols.currentPosition))
+            CurPos5 = TimeSpan.FromSeconds(AxWindowsMediaPlayer5.Ctlcontrols.currentPosition)
             lbl_curpos5.Text = CurPos5.ToString("mm\:ss")
 
             Dim dbauer5 As Integer
             dbauer5 = (AxWindowsMediaPlayer5.currentMedia.duration) - (AxWindowsMediaPlayer5.Ctlcontrols.currentPosition)
-            rest5 = TimeSpan.FromSeconds(Convert.ToDouble(dbauer5))
+            rest5 = TimeSpan.FromSeconds(dbauer5)
 
             lbl_rest5.Text = rest5.ToString("mm\:ss")
         ElseIf AxWindowsMediaPlayer5.playState = WMPPlayState.wmppsStopped Then
@@ -166,15 +165,15 @@ Partial Public Class frm_main
             Dim rest6 As TimeSpan
 
 
-            dsecs6 = TimeSpan.FromSeconds(Convert.ToDouble(AxWindowsMediaPlayer6.currentMedia.duration))
+            dsecs6 = TimeSpan.FromSeconds(AxWindowsMediaPlayer6.currentMedia.duration)
             lbl_p6_duration.Text = dsecs6.ToString("mm\:ss")
 
-            CurPos6 = TimeSpan.FromSeconds(Convert.ToDouble(AxWindowsMediaPlayer6.Ctlcontrols.currentPosition))
+            CurPos6 = TimeSpan.FromSeconds(AxWindowsMediaPlayer6.Ctlcontrols.currentPosition)
             lbl_curpos6.Text = CurPos6.ToString("mm\:ss")
 
             Dim dbauer6 As Integer
             dbauer6 = (AxWindowsMediaPlayer6.currentMedia.duration) - (AxWindowsMediaPlayer6.Ctlcontrols.currentPosition)
-            rest6 = TimeSpan.FromSeconds(Convert.ToDouble(dbauer6))
+            rest6 = TimeSpan.FromSeconds(dbauer6)
 
             lbl_rest6.Text = rest6.ToString("mm\:ss")
         ElseIf AxWindowsMediaPlayer6.playState = WMPPlayState.wmppsStopped Then
@@ -193,15 +192,15 @@ Partial Public Class frm_main
             Dim rest7 As TimeSpan
 
 
-            dsecs7 = TimeSpan.FromSeconds(Convert.ToDouble(AxWindowsMediaPlayer7.currentMedia.duration))
+            dsecs7 = TimeSpan.FromSeconds(AxWindowsMediaPlayer7.currentMedia.duration)
             lbl_p7_duration.Text = dsecs7.ToString("mm\:ss")
 
-            CurPos7 = TimeSpan.FromSeconds(Convert.ToDouble(AxWindowsMediaPlayer7.Ctlcontrols.currentPosition))
+            CurPos7 = TimeSpan.FromSeconds(AxWindowsMediaPlayer7.Ctlcontrols.currentPosition)
             lbl_curpos7.Text = CurPos7.ToString("mm\:ss")
 
             Dim dbauer7 As Integer
             dbauer7 = (AxWindowsMediaPlayer7.currentMedia.duration) - (AxWindowsMediaPlayer7.Ctlcontrols.currentPosition)
-            rest7 = TimeSpan.FromSeconds(Convert.ToDouble(dbauer7))
+            rest7 = TimeSpan.FromSeconds(dbauer7)
 
             lbl_rest7.Text = rest7.ToString("mm\:ss")
         ElseIf AxWindowsMediaPlayer7.playState = WMPPlayState.wmppsStopped Then
@@ -349,7 +348,7 @@ Partial Public Class frm_main
                     ' Centres the form on the primary monitor using integer division. For example,
                     ' a 1920x1080 monitor with an 800x600 form gives x = 560 and y = 240.
                     Dim x = (SystemInformation.PrimaryMonitorSize.Width - Me.Width) \ 2
-                    Dim y = (System.Windows.Forms.SystemInformation.PrimaryMonitorSize.Height - Me.Height) \ 2
+                    Dim y = (SystemInformation.PrimaryMonitorSize.Height - Me.Height) \ 2
 
 
                     Me.Location = New Point(x, y)

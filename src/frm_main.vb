@@ -1,10 +1,7 @@
 Imports System.IO
-Imports System.Security.Cryptography
-Imports System.Net.Mail
 Imports System.Windows.Forms
 Imports WMPLib
 Imports AxWMPLib
-Imports System.Runtime.InteropServices.Marshal
 
 Partial Public Class frm_main
     Inherits System.Windows.Forms.Form
